@@ -219,9 +219,9 @@ Partial Public Class ManageConfig
     '''<remarks>
     '''Auto-generated property.
     '''</remarks>
-    Protected ReadOnly Property ApplicationInstance() As Global.ASP.global_asax
+    Protected ReadOnly Property ApplicationInstance() As Global.[Global]
         Get
-            Return CType(Me.Context.ApplicationInstance, Global.ASP.global_asax)
+            Return CType(Me.Context.ApplicationInstance, Global.[Global])
         End Get
     End Property
 End Class

@@ -39,9 +39,9 @@ Public Class ManageVendors
         End Get
     End Property
 
-    Protected ReadOnly Property ApplicationInstance() As Global.ASP.global_asax
+    Protected ReadOnly Property ApplicationInstance() As Global.[Global]
         Get
-            Return CType(Me.Context.ApplicationInstance, Global.ASP.global_asax)
+            Return CType(Me.Context.ApplicationInstance, Global.[Global])
         End Get
     End Property
 
