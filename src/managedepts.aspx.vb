@@ -1,4 +1,4 @@
-Partial Class ManageDepts
+Partial Public Class ManageDepts
   Inherits ManageBasePage
 
     Protected WithEvents UcHeader1 As Global.ucHeader

@@ -1,4 +1,4 @@
-Partial Class ManageLinks
+Partial Public Class ManageLinks
   Inherits ManageBasePage
 
     Protected WithEvents UcHeader1 As Global.ucHeader
