@@ -24,6 +24,7 @@ http {
     server {
         listen 127.0.0.1:$port;
         root $site;
+        charset utf-8;
         location / {
             index Default.aspx;
             include /etc/nginx/fastcgi_params;
@@ -37,7 +38,7 @@ http {
 CONF
 fastcgi-mono-server4 --applications=/:"$site" --socket=unix:"$run/fastcgi.sock" &
 mono=$!
-nginx -c "$run/nginx.conf" 2>/dev/null &
+nginx -c "$run/nginx.conf" &
 web=$!
 trap 'kill $web $mono 2>/dev/null; wait; rm -rf "$run"' EXIT
 trap 'exit 0' INT TERM

@@ -23,7 +23,7 @@ Namespace Infragistics.WebUI.UltraWebToolbar
     End Class
 
     ''' <summary>
-    ''' Renders each visible button as a postback link, the selected one with the class "selected",
+    ''' Renders each visible button as a postback link, the selected one bold with the class "selected",
     ''' keeps every button's Visible and Selected in view state, and raises ButtonClicked on a click.
     ''' </summary>
     <ParseChildren(True), PersistChildren(False)>
@@ -59,7 +59,10 @@ Namespace Infragistics.WebUI.UltraWebToolbar
             For i As Integer = 0 To Items.Count - 1
                 If Items(i).Visible Then
                     writer.AddAttribute(HtmlTextWriterAttribute.Href, Page.ClientScript.GetPostBackClientHyperlink(Me, i.ToString()))
-                    If Items(i).Selected Then writer.AddAttribute(HtmlTextWriterAttribute.Class, "selected")
+                    If Items(i).Selected Then
+                        writer.AddAttribute(HtmlTextWriterAttribute.Class, "selected")
+                        writer.AddStyleAttribute(HtmlTextWriterStyle.FontWeight, "bold")
+                    End If
                     writer.RenderBeginTag(HtmlTextWriterTag.A)
                     writer.WriteEncodedText(Items(i).Text)
                     writer.RenderEndTag()

@@ -20,6 +20,10 @@ Public Class HomeTests
         Return Regex.Matches(page.Element("span", "Menu1"), ">([^<]+)</a>").Select(Function(m) m.Groups(1).Value).ToArray()
     End Function
 
+    Private Shared Function SelectedButtons(page As Browser) As String()
+        Return Regex.Matches(page.Element("span", "Menu1"), "class=""selected""[^>]*>([^<]+)</a>").Select(Function(m) m.Groups(1).Value).ToArray()
+    End Function
+
     Private Shared Function Shown(page As Browser) As String()
         Return {"dgPeople", "dgDepts", "dgLinks", "dgVendors", "ddlVendorTypes"}.Where(Function(id) page.Html.Contains($"id=""{id}""")).ToArray()
     End Function
@@ -30,7 +34,7 @@ Public Class HomeTests
             Dim page As Browser = site.Start().Browser().Get("")
             Assert.Equal({"dgPeople"}, Shown(page))
             Assert.Equal({"People", "Departments", "Links", "Vendors"}, Buttons(page))
-            Assert.Contains("class=""selected"">People<", page.Html)
+            Assert.Equal({"People"}, SelectedButtons(page))
             Assert.Equal({"Baker", "Baker", "Young"}, Column(page, "dgPeople", 0))
             Assert.Equal({"Al", "Zoe", "Amy"}, Column(page, "dgPeople", 1))
         End Using
@@ -56,14 +60,13 @@ Public Class HomeTests
             Assert.Equal({"dgLinks"}, Shown(page))
             Assert.Equal({"Intranet", "Wiki"}, Column(page, "dgLinks", 0))
             Assert.Contains("<a href=""http://intra.example"">Intranet</a>", page.Html)
-            Assert.Contains("class=""selected"">Links<", page.Html)
+            Assert.Equal({"Links"}, SelectedButtons(page))
             Assert.Equal({"People", "Links", "Vendors"}, Buttons(page))
 
             page.Click("Vendors")
             Assert.Equal({"dgVendors", "ddlVendorTypes"}, Shown(page))
             Assert.Equal({"Basics", "Inky", "Pulp"}, Column(page, "dgVendors", 0))
-            Assert.Contains("class=""selected"">Vendors<", page.Html)
-            Assert.DoesNotContain("class=""selected"">Links<", page.Html)
+            Assert.Equal({"Vendors"}, SelectedButtons(page))
             Assert.Equal({"People", "Links", "Vendors"}, Buttons(page))
 
             page.Click("People")
