@@ -44,16 +44,18 @@ Public Class Site
         Port = CType(listener.LocalEndpoint, IPEndPoint).Port
         listener.Stop()
         Server = Process.Start("bash", {Path.Combine(Repo, "start.sh"), Port.ToString(), Folder})
-        Dim deadline As Date = Date.Now.AddSeconds(60)
-        Do
-            Try
-                Using client As New Sockets.TcpClient("127.0.0.1", Port)
-                End Using
-                Return Me
-            Catch ex As Sockets.SocketException When Date.Now < deadline
+        ' nginx answers 502 until Mono's FastCGI server is up; a static page needs no session or data.
+        Using client As New HttpClient()
+            Dim deadline As Date = Date.Now.AddSeconds(60)
+            Do
+                Try
+                    If client.GetAsync($"http://127.0.0.1:{Port}/help/errorpages/DataAccessDenied.htm").Result.IsSuccessStatusCode Then Return Me
+                Catch ex As AggregateException When Date.Now < deadline
+                End Try
+                Assert.True(Date.Now < deadline, "the site did not start")
                 Threading.Thread.Sleep(200)
-            End Try
-        Loop
+            Loop
+        End Using
     End Function
 
     Public Sub [Stop]()
