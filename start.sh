@@ -6,7 +6,6 @@ set -eu
 port=${1:-8080}
 site=$(cd "${2:-$(dirname "$0")/src}" && pwd)
 run=$(mktemp -d)
-export MONO_IOMAP=all
 cat > "$run/nginx.conf" <<CONF
 user $(id -un);
 worker_processes 1;
@@ -30,7 +29,6 @@ http {
             include /etc/nginx/fastcgi_params;
             fastcgi_param SCRIPT_FILENAME \$document_root\$fastcgi_script_name;
             fastcgi_param PATH_INFO "";
-            fastcgi_index Default.aspx;
             fastcgi_pass unix:$run/fastcgi.sock;
         }
     }
