@@ -10,7 +10,7 @@ Public Class Site
     Private Server As Process
 
     ''' <summary>
-    ''' Copies src/ without obj/; with seed SQL, makes data/Data.mdb from the structure file and runs it there.
+    ''' Copies src/ without obj/ and the data files made by earlier runs; with seed SQL, makes data/Data.mdb from the structure file and runs it there.
     ''' </summary>
     Public Sub New(Optional seedSql As String = Nothing)
         Dim source As String = Path.Combine(Repo, "src")
@@ -120,8 +120,8 @@ Public Class Browser
         Dim link As Match = Regex.Match(Html, "<a [^>]*href=""([^""]*)""[^>]*>" & Regex.Escape(linkText) & "</a>")
         Assert.True(link.Success, "no link " & linkText)
         Dim href As String = WebUtility.HtmlDecode(link.Groups(1).Value)
-        Dim call_ As Match = Regex.Match(href, "__doPostBack\('([^']*)','([^']*)'\)")
-        If call_.Success Then Return PostBack(call_.Groups(1).Value, call_.Groups(2).Value)
+        Dim postBack As Match = Regex.Match(href, "__doPostBack\('([^']*)','([^']*)'\)")
+        If postBack.Success Then Return Me.PostBack(postBack.Groups(1).Value, postBack.Groups(2).Value)
         Return [Get](New Uri(Url, href).ToString())
     End Function
 
