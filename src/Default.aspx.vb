@@ -189,7 +189,11 @@ Public Class _Default
                 ' Cells(1) holds the VendorTypeID as text, and a value of "0" means no type.
                 ' Rows.Find needs a primary key on VendorTypes.
                 DR = dsDirectory1.Tables("VendorTypes").Rows.Find(Val(e.Item.Cells(1).Text))
-                e.Item.Cells(1).Text = DR("TypeName").ToString
+                If DR Is Nothing Then
+                    e.Item.Cells(1).Text = ""
+                Else
+                    e.Item.Cells(1).Text = DR("TypeName").ToString
+                End If
             Else
                 e.Item.Cells(1).Text = ""
             End If
@@ -201,8 +205,9 @@ Public Class _Default
             ctl.Text = e.Item.Cells(5).Text
 
             name = Trim(e.Item.Cells(5).Text)
-            ' Spaces become "+". For example, "12 Main St" gives the query string q=12+Main+St.
-            ctl.NavigateUrl = "http://maps.google.com/maps?q=" & Replace(name, " ", "+")
+            ' The address is URL-encoded, so spaces become "+". For example, "12 Main St" gives the
+            ' query string q=12+Main+St.
+            ctl.NavigateUrl = "http://maps.google.com/maps?q=" & Server.UrlEncode(Server.HtmlDecode(name))
 
         End If
     End Sub

@@ -47,7 +47,7 @@ Public Class ManageConfig
             DR("DirectoryTitleColor") = ddlColors.SelectedValue
             DR("LogoImage") = txtLogoImage.Text
             If txtAdminPassword.Text.Length > 0 Then
-                DR("AdminPassword") = txtAdminPassword.Text
+                DR("AdminPassword") = HashPassword(txtAdminPassword.Text)
             End If
 
             DR("ShowPeople") = cbShowPeople.Checked

@@ -20,11 +20,13 @@ Public Class [Global]
     ''' Config holds no rows.
     ''' </summary>
     Sub Session_Start(ByVal sender As Object, ByVal e As EventArgs)
-        ' Fires when the session is started
-        If DatabaseFile = "" Or DatabaseFile <> GetDBFileToUse() Or _
-               dsDirectory1.Tables("Config").Rows.Count = 0 Then
-            GetData()
-        End If
+        ' Fires when the session is started; sessions that start together check and load in turn
+        SyncLock dsDirectory1
+            If DatabaseFile = "" Or DatabaseFile <> GetDBFileToUse() Or _
+                   dsDirectory1.Tables("Config").Rows.Count = 0 Then
+                GetData()
+            End If
+        End SyncLock
     End Sub
 
     Sub Application_BeginRequest(ByVal sender As Object, ByVal e As EventArgs)

@@ -6,7 +6,7 @@ Public Class Login
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Page.SetFocus(Me.txtPassword)
         If Me.Page.IsPostBack Then
-            If Me.txtPassword.Text = dsDirectory1.Tables("Config").Rows(0)("AdminPassword").ToString() Then
+            If PasswordMatches(Me.txtPassword.Text, dsDirectory1.Tables("Config").Rows(0)("AdminPassword").ToString()) Then
                 Session("LoggedAsAdmin") = True
                 Me.Response.Redirect("ManagePeople.aspx")
             Else

@@ -94,10 +94,10 @@ Public Class HomeTests
 
     <Fact>
     Public Sub VendorsShowTypeNamesMapLinksAndFilterByType()
-        Using site As New Site(Seed)
+        Using site As New Site(Seed & "INSERT INTO Vendors (VendorID, VendorTypeID, CompanyName, FullAddress) VALUES (4, 9, 'Quill', '1 Ash Rd');")
             Dim page As Browser = site.Start().Browser().Get("Default.aspx").Click("Vendors")
-            Assert.Equal({"", "Toner", "Paper"}, Column(page, "dgVendors", 1))
-            Assert.Equal({"3 Oak Rd", "12 Main St Springfield", "9 Elm St"}, Column(page, "dgVendors", 4))
+            Assert.Equal({"", "Toner", "Paper", ""}, Column(page, "dgVendors", 1))
+            Assert.Equal({"3 Oak Rd", "12 Main St Springfield", "9 Elm St", "1 Ash Rd"}, Column(page, "dgVendors", 4))
             Assert.Equal(5, page.Rows("dgVendors")(0).Length)
             Dim link As String = Regex.Match(page.Html, "<a [^>]*>12 Main St Springfield</a>").Value
             Assert.Contains("href=""http://maps.google.com/maps?q=12+Main+St+Springfield""", link)
@@ -109,7 +109,7 @@ Public Class HomeTests
             Assert.Equal({"Toner"}, Column(page, "dgVendors", 1))
 
             page.PostBack("ddlVendorTypes", "", "ddlVendorTypes=0")
-            Assert.Equal({"Basics", "Inky", "Pulp"}, Column(page, "dgVendors", 0))
+            Assert.Equal({"Basics", "Inky", "Pulp", "Quill"}, Column(page, "dgVendors", 0))
         End Using
     End Sub
 

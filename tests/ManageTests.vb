@@ -221,7 +221,8 @@ Public Class ManageTests
             Assert.Contains("color:Crimson", page.Tag("span", "UcHeader1_lblDirectoryTitle"))
             Assert.Equal("Staff List|Crimson|staff.png|old|0|1|0|1", site.Sql("SELECT DirectoryTitle, DirectoryTitleColor, LogoImage, AdminPassword, ShowPeople, ShowDepts, ShowLinks, ShowVendors FROM Config"))
             page.Submit("cmdSave", "txtAdminPassword=new")
-            Assert.Equal("new", site.Sql("SELECT AdminPassword FROM Config"))
+            Assert.Matches("^PBKDF2\$[A-Za-z0-9+/]{22}==\$[A-Za-z0-9+/]{43}=$", site.Sql("SELECT AdminPassword FROM Config"))
+            Assert.EndsWith("/ManagePeople.aspx", site.Browser().Get("Default.aspx").Click("Manage").Submit(Nothing, "txtPassword=new").Url.AbsolutePath)
 
             site.Sql("UPDATE Config SET DirectoryTitle = 'Edited Outside', ShowPeople = 1")
             page.Submit("cmdReload")

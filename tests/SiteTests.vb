@@ -45,6 +45,17 @@ Public Class SiteTests
     End Sub
 
     <Fact>
+    Public Sub VisitorsArrivingTogetherAllGetTheDirectory()
+        Using site As New Site("INSERT INTO People (PeopleID, FirstName, LastName) VALUES (1, 'Amy', 'Young'), (2, 'Al', 'Baker');")
+            site.Start()
+            Dim visits As Browser() = Threading.Tasks.Task.WhenAll(Enumerable.Range(0, 8).Select(Function(i) Threading.Tasks.Task.Run(Function() site.Browser().Get("Default.aspx")))).Result
+            For Each page As Browser In visits
+                Assert.Equal({"Baker", "Young"}, page.Rows("dgPeople").Select(Function(row) row(0)))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnExistingDatabaseFileIsReadAndNeverOverwritten()
         Using site As New Site("UPDATE Config SET DirectoryTitle = 'Existing Data'")
             Dim page As Browser = site.Start().Browser().Get("About.aspx")
