@@ -16,7 +16,7 @@ Partial Public Class ManageVendorTypes
     Protected WithEvents UcFooter1 As Global.ucFooter
     Protected WithEvents Form1 As Global.System.Web.UI.HtmlControls.HtmlForm
 
-    Dim dv1 As New DataView
+    Dim dvVendorTypes As New DataView
     Dim TableName As String = "VendorTypes"
     Dim DR As DataRow
 
@@ -109,9 +109,9 @@ Partial Public Class ManageVendorTypes
 
     Private Sub RefreshList()
         ' The list value must be the table's key, because Page_Load passes it to Rows.Find.
-        dv1.Table = modCommon.dsDirectory1.Tables(TableName)
-        dv1.Sort = "TypeName"
-        lbList.DataSource = dv1
+        dvVendorTypes.Table = modCommon.dsDirectory1.Tables(TableName)
+        dvVendorTypes.Sort = "TypeName"
+        lbList.DataSource = dvVendorTypes
         lbList.DataTextField = "TypeName"
         lbList.DataValueField = "VendorTypeID"
         lbList.DataBind()

@@ -29,7 +29,7 @@ Public Class ManageVendors
     Protected WithEvents UcFooter1 As Global.ucFooter
     Protected WithEvents Form1 As Global.System.Web.UI.HtmlControls.HtmlForm
 
-    Dim dv1 As DataView = New DataView
+    Dim dvVendors As DataView = New DataView
     Dim TableName As String = "Vendors"
     Dim DR As DataRow
 
@@ -144,9 +144,9 @@ Public Class ManageVendors
     End Sub
 
     Private Sub RefreshList()
-        dv1.Table = dsDirectory1.Tables(TableName)
-        dv1.Sort = "CompanyName"
-        lbList.DataSource = dv1
+        dvVendors.Table = dsDirectory1.Tables(TableName)
+        dvVendors.Sort = "CompanyName"
+        lbList.DataSource = dvVendors
         lbList.DataTextField = "CompanyName"
         lbList.DataValueField = "VendorID"
         lbList.DataBind()

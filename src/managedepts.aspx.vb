@@ -24,7 +24,7 @@ Partial Public Class ManageDepts
     Protected WithEvents UcFooter1 As Global.ucFooter
     Protected WithEvents Form1 As Global.System.Web.UI.HtmlControls.HtmlForm
 
-    Dim dv1 As New DataView
+    Dim dvDepts As New DataView
     Dim TableName As String = "Departments"
     Dim DR As DataRow
 
@@ -116,11 +116,11 @@ Partial Public Class ManageDepts
     End Sub
 
     Private Sub RefreshList()
-        dv1.Table = dsDirectory1.Tables(TableName)
+        dvDepts.Table = dsDirectory1.Tables(TableName)
         ' Departments are listed alphabetically. Each item's value is its DeptID for later
         ' lookups.
-        dv1.Sort = "DeptName"
-        lbList.DataSource = dv1
+        dvDepts.Sort = "DeptName"
+        lbList.DataSource = dvDepts
         lbList.DataTextField = "DeptName"
         lbList.DataValueField = "DeptID"
         lbList.DataBind()

@@ -20,7 +20,7 @@ Partial Public Class ManageLinks
     Protected WithEvents UcFooter1 As Global.ucFooter
     Protected WithEvents Form1 As Global.System.Web.UI.HtmlControls.HtmlForm
 
-    Dim dv1 As New DataView
+    Dim dvLinks As New DataView
     Dim TableName As String = "Links"
     Dim DR As DataRow
 
@@ -104,10 +104,10 @@ Partial Public Class ManageLinks
     End Sub
 
     Private Sub RefreshList()
-        dv1.Table = dsDirectory1.Tables(TableName)
+        dvLinks.Table = dsDirectory1.Tables(TableName)
         ' Links are listed by name. Each item's value is its LinkID.
-        dv1.Sort = "LinkName"
-        lbList.DataSource = dv1
+        dvLinks.Sort = "LinkName"
+        lbList.DataSource = dvLinks
         lbList.DataTextField = "LinkName"
         lbList.DataValueField = "LinkID"
         lbList.DataBind()
