@@ -36,9 +36,9 @@ Partial Public Class ManageDepts
         End If
 
         ' Page fields are rebuilt on every request, so the selected row is looked up again here.
-        ' Load runs before the button and list events, and they all rely on DR. The test reads as
-        ' "a value is selected". Find needs DeptID to be the table's primary key.
-        If lbList.SelectedValue = "" = False Then DR = dsDirectory1.Tables(TableName).Rows.Find(lbList.SelectedValue)
+        ' Load runs before the button and list events, and they all rely on DR. Find needs DeptID
+        ' to be the table's primary key.
+        If lbList.SelectedValue <> "" Then DR = dsDirectory1.Tables(TableName).Rows.Find(lbList.SelectedValue)
       ' If the user cancels the confirm box, returning false stops the postback, so no delete
       ' runs.
       cmdDelete.Attributes.Add("onclick", "return confirm('Are you sure you wish to DELETE this record?');")

@@ -31,9 +31,9 @@ Partial Public Class ManageLinks
             Call RefreshList()
         End If
 
-        ' DR is found again on every request, before any click handler runs. The test reads as "a
-        ' value is selected". Find needs LinkID as the primary key.
-        If lbList.SelectedValue = "" = False Then DR = dsDirectory1.Tables(TableName).Rows.Find(lbList.SelectedValue)
+        ' DR is found again on every request, before any click handler runs. Find needs LinkID as
+        ' the primary key.
+        If lbList.SelectedValue <> "" Then DR = dsDirectory1.Tables(TableName).Rows.Find(lbList.SelectedValue)
       ' Cancelling the confirm box returns false and stops the postback.
       cmdDelete.Attributes.Add("onclick", "return confirm('Are you sure you wish to DELETE this record?');")
 
