@@ -63,19 +63,18 @@ Public Module modCommon
         'Returns the fully qualified path to the database, or an empty string if it cannot be created
         Dim strDBName As String
         Dim strFile As String = ""
-        Dim DBFileToUse As String
         Dim StructureFile As String
         ' Its first field names the database file inside the data directory.
-        Dim NewDB As String = ServerDataPath & DBFileNameStoredInThisFile
+        Dim DBNameFile As String = ServerDataPath & DBFileNameStoredInThisFile
 
         'Structure file to copy from
         StructureFile = ServerDataPath & DatabaseStructureFile
 
         'Look for the DBFileNameStoredInThisFile, if it doesn't exist then use Data.mdb
         Try
-            If File.Exists(NewDB) Then
+            If File.Exists(DBNameFile) Then
                 ' Input reads only the first comma-delimited field of the file.
-                FileOpen(1, NewDB, OpenMode.Input)
+                FileOpen(1, DBNameFile, OpenMode.Input)
                 Input(1, strFile)
                 FileClose(1)
             Else
@@ -99,15 +98,10 @@ Public Module modCommon
             End If
         Catch ex As Exception
             ' An empty string means no usable database; GetData then stops.
-            DBFileToUse = ""
-            GoTo ErrorHandler
+            Return ""
         End Try
 
-        DBFileToUse = strDBName
-        Return DBFileToUse
-
-ErrorHandler:
-        Return DBFileToUse
+        Return strDBName
     End Function
 
     Public Sub GetData()
@@ -150,9 +144,6 @@ ErrorHandler:
             daVendorTypes.Fill(dsDirectory1, "VendorTypes")
             daLinks.Fill(dsDirectory1, "Links")
         End SyncLock
-
-        Exit Sub
-
     End Sub
 
 
@@ -167,8 +158,5 @@ ErrorHandler:
             daVendorTypes.Update(dsDirectory1, "VendorTypes")
             daLinks.Update(dsDirectory1, "Links")
         End SyncLock
-
-        Exit Sub
-
     End Sub
 End Module
