@@ -13,9 +13,9 @@ Partial Public Class About
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Label text is kept in view state, so it is only set on the first request.
         If Not Page.IsPostBack Then
-            lblAppName.Text = "Company Directory"
-            lblCopyright.Text = "©Copyright Privitra Systems"
-            lblVersion.Text = "version 2.1"
+            lblAppName.Text = AppTitle
+            lblCopyright.Text = "©Copyright " & AppCompany
+            lblVersion.Text = "version " & AppVersion
         End If
     End Sub
 

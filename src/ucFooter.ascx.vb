@@ -5,10 +5,10 @@ Partial Class ucFooter
     ''' Set on every load, including postbacks, so these override any markup values.
     ''' </summary>
     Private Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        hlAppTitle.Text = "Company Directory"
+        hlAppTitle.Text = AppTitle
         hlAppTitle.NavigateUrl = "About.aspx"
 
-        hlCompany.Text = "©Copyright Privitra Systems"
+        hlCompany.Text = "©Copyright " & AppCompany
         hlCompany.NavigateUrl = "http://www.privitrasystems.com"
     End Sub
 End Class
