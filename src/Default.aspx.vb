@@ -70,19 +70,19 @@ Public Class _Default
             DR = dsDirectory1.Tables("Config").Rows(0)
 
             'Show menu items based on config file
-            Dim i As TBarButton = Me.Menu1.Items(0)
+            Dim tbButton As TBarButton = Me.Menu1.Items(0)
             ' Items 0 to 3 must stay in the order People, Departments, Links, Vendors. The Show*
             ' subs select buttons by the same indexes.
-            i.Visible = DR("ShowPeople")
+            tbButton.Visible = DR("ShowPeople")
 
-            i = Menu1.Items(1)
-            i.Visible = DR("ShowDepts")
+            tbButton = Menu1.Items(1)
+            tbButton.Visible = DR("ShowDepts")
 
-            i = Menu1.Items(2)
-            i.Visible = DR("ShowLinks")
+            tbButton = Menu1.Items(2)
+            tbButton.Visible = DR("ShowLinks")
 
-            i = Menu1.Items(3)
-            i.Visible = DR("ShowVendors")
+            tbButton = Menu1.Items(3)
+            tbButton.Visible = DR("ShowVendors")
 
             ' If none of the first three flags is set, Vendors is shown even when ShowVendors is
             ' false.
@@ -133,7 +133,7 @@ Public Class _Default
             If ddlVendorTypes.SelectedIndex = 0 Then
                 dvVendors.RowFilter = ""
             Else
-                dvVendors.RowFilter = "VendorTypeID = " & ddlVendorTypes.SelectedValue.ToString
+                dvVendors.RowFilter = "VendorTypeID = " & ddlVendorTypes.SelectedValue
             End If
 
             dgVendors.DataBind()
@@ -223,7 +223,7 @@ Public Class _Default
         If ddlVendorTypes.SelectedIndex = 0 Then
             dvVendors.RowFilter = ""
         Else
-            dvVendors.RowFilter = "VendorTypeID = " & ddlVendorTypes.SelectedValue.ToString
+            dvVendors.RowFilter = "VendorTypeID = " & ddlVendorTypes.SelectedValue
         End If
 
         dgVendors.DataBind()
